@@ -1,0 +1,4 @@
+Partial Class frmSettings
+    Inherits System.Windows.Forms.Form
+
+End Class
