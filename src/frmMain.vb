@@ -1,5 +1,5 @@
 Option Explicit On
-Imports ExistcoExcellaDriver
+Imports ValtatiaExcellaDriver
 Imports System.Threading
 Imports System.Management
 Imports System.Text.RegularExpressions

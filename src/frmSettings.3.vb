@@ -4,7 +4,7 @@ Partial Public Class frmSettings
     Inherits System.Windows.Forms.Form
 
 #Region "Form Functions"
-    Private Sub frmSettings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmSettings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Using frmAcceptPassword As New frmAcceptPassword()
             ' Only Cancel aborts. The form closes before any settings are loaded, and any other

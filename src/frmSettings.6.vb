@@ -1,4 +1,4 @@
-Imports ExistcoExcellaDriver
+Imports ValtatiaExcellaDriver
 
 Partial Public Class frmSettings
     Inherits System.Windows.Forms.Form

@@ -689,4 +689,30 @@ Module modDataOutput
     End Sub                                    'SendScannedCheckDataToKeyboard
 
 #End Region
+
+#Region " Keystrokes "
+
+    ''' <summary>
+    ''' Types the text into the active application. The characters SendKeys reads as commands are
+    ''' put in braces, so that they are typed as they are.
+    ''' </summary>
+    Public Sub MySendKeys(ByVal strText As String)
+        SendKeys.SendWait(Text.RegularExpressions.Regex.Replace(strText, "[+^%~(){}\[\]]", "{$0}"))
+    End Sub
+
+    ''' <summary>
+    ''' Types the STX (start of text, code 2) control character.
+    ''' </summary>
+    Public Sub SendSTXKey()
+        MySendKeys(Chr(2))
+    End Sub
+
+    ''' <summary>
+    ''' Types the ETX (end of text, code 3) control character.
+    ''' </summary>
+    Public Sub SendETXKey()
+        MySendKeys(Chr(3))
+    End Sub
+
+#End Region
 End Module

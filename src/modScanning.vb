@@ -259,6 +259,55 @@ Module modScanning
         End If
     End Sub
 
+    ''' <summary>
+    ''' The endorsement text of each side, with the variables of the cheque printing settings filled
+    ''' in. %n is the number this cheque gets once it is scanned.
+    ''' </summary>
+    Private Function GetChequePrintTextFront(ByVal dtScanTime As Date) As String
+        Return ReplaceVariables(Settings.ChequePrintingFrontText, dtScanTime, Settings.ChequePrintingDateFormat, Settings.ChequePrintingTimeFormat, Settings.ScanNumber + 1)
+    End Function
+
+    Private Function GetChequePrintTextBack(ByVal dtScanTime As Date) As String
+        Return ReplaceVariables(Settings.ChequePrintingBackText, dtScanTime, Settings.ChequePrintingDateFormat, Settings.ChequePrintingTimeFormat, Settings.ScanNumber + 1)
+    End Function
+
+    ''' <summary>
+    ''' %d and %t become the date and time in the given formats, %n the number and %% a single %.
+    ''' </summary>
+    Private Function ReplaceVariables(ByVal strText As String, ByVal dDateTime As Date, ByVal strDateFormat As String, ByVal strTimeFormat As String, ByVal intNumber As Integer) As String
+        Dim dicValues As New Dictionary(Of String, String) From {{"%d", dDateTime.ToString(strDateFormat)}, {"%t", dDateTime.ToString(strTimeFormat)}, {"%n", intNumber.ToString()}, {"%%", "%"}}
+        Return Text.RegularExpressions.Regex.Replace(strText, "%[dtn%]", Function(m As Text.RegularExpressions.Match) dicValues(m.Value))
+    End Function
+
+    ''' <summary>
+    ''' The image file name without its extension, as the image settings give it: folder and name,
+    ''' then the date, time, cheque no, BSB and account no where those are added, then the suffix of
+    ''' the side. Path.Combine is used because the image is saved by GDI+, which takes the path as
+    ''' it is.
+    ''' </summary>
+    Private Function GetChequeFileName(ByVal isSide As ImageSide, ByVal dDateTime As Date, ByVal strCheqNo As String, ByVal strBSB As String, ByVal strAccNo As String) As String
+        Dim strFileName As String = clsGlobal.g_strImageFileName
+        If clsGlobal.g_strImageFileNameForDisplay.Contains("[Date") Then strFileName &= "_" & dDateTime.ToString("yyyyMMdd")
+        If clsGlobal.g_strImageFileNameForDisplay.Contains("[Time") Then strFileName &= "_" & dDateTime.ToString("HHmmss")
+        If clsGlobal.g_intImageAddChequeNo = 1 Then strFileName &= "_" & strCheqNo
+        If clsGlobal.g_intImageAddBsbNo = 1 Then strFileName &= "_" & strBSB
+        If clsGlobal.g_intImageAddAccNo = 1 Then strFileName &= "_" & strAccNo
+        If isSide = ImageSide.Front Then
+            strFileName &= clsGlobal.g_strFrontImageSuffix
+        Else
+            strFileName &= clsGlobal.g_strBackImageSuffix
+        End If
+        Return IO.Path.Combine(clsGlobal.g_strImagePath, strFileName)
+    End Function
+
+    ''' <summary>
+    ''' The ID card image file name without its extension: IDCardSavePath and IDCardFileName with
+    ''' its variables filled in. An ID card has one side, so the side does not change the name.
+    ''' </summary>
+    Private Function GetIDCardFileName(ByVal isSide As ImageSide, ByVal dDateTime As Date) As String
+        Return IO.Path.Combine(Settings.IDCardSavePath, ReplaceVariables(Settings.IDCardFileName, dDateTime, Settings.IDCardDateFormat, Settings.IDCardTimeFormat, Settings.ScanNumber))
+    End Function
+
     Public Sub GetScanData()
         ' Devices with an all-in-one mode handle every feeder in one pass. Otherwise the feeders
         ' are checked one by one in this order.
