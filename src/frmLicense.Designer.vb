@@ -109,7 +109,6 @@ Partial Class frmLicense
         Me.Name = "frmLicense"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Device Licence"
-        Me.TopMost = True
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
