@@ -91,21 +91,20 @@ Module TestSupport
 
     ''' <summary>
     ''' Runs the action while a timer on this thread answers its dialogs: each message box is closed
-    ''' and its caption kept; any other form of this thread is handed to fnAnswer.
+    ''' and its caption kept; while none is open, the other forms of this thread are handed to
+    ''' fnAnswer, after the tick, since a timer does not tick again inside its own handler.
     ''' </summary>
     Public Function Answering(ByVal actRun As Action, Optional ByVal fnAnswer As Action(Of Form) = Nothing) As List(Of String)
         Dim lstCaptions As New List(Of String)
         Using tmrAnswer As New Windows.Forms.Timer With {.Interval = 200}
             AddHandler tmrAnswer.Tick, Sub()
-                                           For Each frmOpen As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                               If frmOpen.InvokeRequired OrElse Not frmOpen.Visible Then Continue For
-                                               If frmOpen.GetType().Name = "MessageBoxForm" Then
-                                                   lstCaptions.Add(frmOpen.Text)
-                                                   frmOpen.Close()
-                                               ElseIf fnAnswer IsNot Nothing Then
-                                                   fnAnswer(frmOpen)
-                                               End If
+                                           Dim lstForms As List(Of Form) = Application.OpenForms.Cast(Of Form).Where(Function(f) Not f.InvokeRequired AndAlso f.Visible).ToList()
+                                           Dim lstBoxes As List(Of Form) = lstForms.Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                                           For Each frmBox As Form In lstBoxes
+                                               lstCaptions.Add(frmBox.Text)
+                                               frmBox.Close()
                                            Next
+                                           If lstBoxes.Count = 0 AndAlso fnAnswer IsNot Nothing Then lstForms.ForEach(Sub(f) f.BeginInvoke(fnAnswer, f))
                                        End Sub
             tmrAnswer.Start()
             actRun()
