@@ -85,6 +85,7 @@ Module TestSupport
             Pump()
             actTyping()
             Pump()
+            Pump()
             Return txtTarget.Text.Replace(vbCr, "")
         End Using
     End Function
