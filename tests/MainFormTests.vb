@@ -84,12 +84,16 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
-    Public Sub USBDeviceIsOpenedWithTheOldHardwareWarning()
+    Public Sub USBDeviceIsOpenedWithItsDebugLinesAndTheOldHardwareWarning()
         Scenario(Sub()
-                     AddDevice("SCAN1", "ID MSR")
                      StartProgram(New clsSettings)
+                     Assert.True(Shows("Waiting for device to become ready..."))
+                     m_prcProgram.StandardInput.WriteLine("debug")
+                     Assert.True(Shows("VISIBLE"))
+                     AddDevice("SCAN1", "ID MSR")
 
-                     Assert.True(Shows("USB device ""SCAN1"" opened.", "WARNING: Device is older hardware."))
+                     Assert.True(Shows("USB device ""SCAN1"" opened.", "DEBUG: Device supports ALL mode: False", "DEBUG: Device supports color scan: False",
+                                       "DEBUG: Device supports ID scan: True", "DEBUG: Device supports MSR scan: True", "WARNING: Device is older hardware."))
                  End Sub)
     End Sub
 

@@ -2,7 +2,7 @@
 ''' Test helper. Runs the program as its start command does (modStartUp.Main), in this process, and
 ''' writes what a person would see: each new line of the main form's status box, "LICENCE serial"
 ''' when the licence dialog shows, "MESSAGE caption" for each message box (which it closes) and
-''' "ENDED" when the program ends. Lines on its input click the main form's Open (tray), Clear and
+''' "ENDED" when the program ends. Lines on its input click the main form's Open (tray), Debug and
 ''' Exit, or enter a licence key. A program that hangs under Mono ends with this process.
 ''' </summary>
 Module Runner
@@ -70,9 +70,15 @@ Module Runner
                                    End Sub)
             Next
         Else
-            Dim btnClick As ToolStripItem = If(strWord = "open", m_frmMain.mitTrayOpenApp, m_frmMain.mnuExit)
             m_frmMain.BeginInvoke(Sub()
-                                      If strWord = "clear" Then m_frmMain.cmdClear.PerformClick() Else btnClick.PerformClick()
+                                      Select Case strWord
+                                          Case "open"
+                                              m_frmMain.mitTrayOpenApp.PerformClick()
+                                          Case "debug"
+                                              m_frmMain.chkDebug.Checked = True
+                                          Case Else
+                                              m_frmMain.mnuExit.PerformClick()
+                                      End Select
                                       Console.WriteLine("VISIBLE " & m_frmMain.Visible)
                                   End Sub)
         End If
