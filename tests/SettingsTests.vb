@@ -224,4 +224,36 @@ Public Class SettingsTests
         Assert.Equal({"Change Pasword"}, Save(m_frmSettings.tpSecuritySettings))
         Assert.Equal(DESEncryptString("secret"), Settings.SettingsPassword)
     End Sub
+    <Fact>
+    Public Sub AsciiTablesListTheCodesForTheTokens()
+        Open("secret")
+        m_frmSettings.tcSettings.SelectedTab = m_frmSettings.tpChequeSettings
+        Dim lstTables As New List(Of String)
+        Dim fnClose As Action(Of Form) = Sub(frmOpen)
+                                             If TypeOf frmOpen Is frmAsciiStandard Then
+                                                 lstTables.Add(DirectCast(frmOpen, frmAsciiStandard).txtTable.Text)
+                                                 frmOpen.Close()
+                                             End If
+                                         End Sub
+        Answering(Sub() m_frmSettings.btnAscii.PerformClick(), fnClose)
+        Answering(Sub() m_frmSettings.btnExtendedAscii.PerformClick(), fnClose)
+
+        Assert.Contains("   2  STX", lstTables(0))
+        Assert.Contains("  65  A", lstTables(0))
+        Assert.DoesNotContain(" 128  ", lstTables(0))
+        Assert.Contains(" 200  " & Chr(200), lstTables(1))
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsTheProgramsNameAndVersion()
+        Dim strShown As String = ""
+        Using frmInfo As New frmAbout
+            Answering(Sub() frmInfo.ShowDialog(), Sub(frmOpen)
+                                                      If frmOpen IsNot frmInfo Then Return
+                                                      strShown = frmInfo.lblProductName.Text & " " & frmInfo.lblVersion.Text
+                                                      frmInfo.btnOK.PerformClick()
+                                                  End Sub)
+        End Using
+        Assert.Equal("Valtatia Telsalio Excella Wedge Utility Version 1.0.0.0", strShown)
+    End Sub
 End Class
