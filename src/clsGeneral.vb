@@ -8,6 +8,7 @@ Imports System.IO
 ''' creates its default file where none exists.
 ''' </summary>
 Module clsGeneral
+    Private ReadOnly m_objLogLock As New Object
 
     ''' <summary>
     ''' Appends a time-stamped line to ExcellaWedge.log in the application folder. A failure to
@@ -15,7 +16,7 @@ Module clsGeneral
     ''' </summary>
     Public Sub WriteToLogFile(ByVal strSource As String, ByVal strMessage As String)
         Try
-            SyncLock g_strApplicationPath
+            SyncLock m_objLogLock
                 File.AppendAllText(g_strApplicationPath & "\ExcellaWedge.log", Now.ToString("yyyy-MM-dd HH:mm:ss") & " " & strSource & ": " & strMessage & vbCrLf)
             End SyncLock
         Catch ex As Exception
