@@ -104,7 +104,7 @@ Module clsGeneral
         Dim v() As String = File.ReadAllLines(g_strImageSettingFilePath)(0).Split("|"c)
         g_strImagePath = v(0)
         g_strImageFileName = v(1)
-        g_strImageFileNameForDisplay = v(1) & CStr(IIf(CBool(v(2)), "[Date]", "")) & CStr(IIf(CBool(v(3)), "[Time]", ""))
+        g_strImageFileNameForDisplay = ImageFileNameForDisplay(v(1), CBool(v(2)), CBool(v(3)))
         g_strImageType = v(4)
         g_intImageAddChequeNo = CInt(v(5))
         g_intImageAddBsbNo = CInt(v(6))
@@ -112,6 +112,13 @@ Module clsGeneral
         g_strFrontImageSuffix = v(8)
         g_strBackImageSuffix = v(9)
     End Sub
+
+    ''' <summary>
+    ''' The image file name for display: the name, with [Date] and [Time] where those are added.
+    ''' </summary>
+    Public Function ImageFileNameForDisplay(ByVal strName As String, ByVal blnAddDate As Boolean, ByVal blnAddTime As Boolean) As String
+        Return strName & CStr(IIf(blnAddDate, "[Date]", "")) & CStr(IIf(blnAddTime, "[Time]", ""))
+    End Function
 
     ''' <summary>
     ''' Loads a card reader format: one line of eleven True/False values in the order of the

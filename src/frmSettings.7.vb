@@ -237,7 +237,7 @@ Partial Public Class frmSettings
     ''' </summary>
     Private Sub chkAddDateToFileName_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAddDateToFileName.CheckedChanged, chkAddTimeToFileName.CheckedChanged
         If m_blnLoadFinished Then
-            g_strImageFileNameForDisplay = g_strImageFileName & CStr(IIf(chkAddDateToFileName.Checked, "[Date]", "")) & CStr(IIf(chkAddTimeToFileName.Checked, "[Time]", ""))
+            g_strImageFileNameForDisplay = clsGeneral.ImageFileNameForDisplay(g_strImageFileName, chkAddDateToFileName.Checked, chkAddTimeToFileName.Checked)
         End If
     End Sub
 
