@@ -17,6 +17,9 @@ Friend Class frmMain
     Private WithEvents m_mewUsbEvent As ManagementEventWatcher
 
     Private Sub frmMain_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        ' Mono raises Load again when the window handle is made anew (ShowInTaskbar below); the
+        ' watcher and the device thread are started once.
+        If Not m_tProcessThread Is Nothing Then Exit Sub
 
         Try
             If g_blnAppIsDemo = True Then

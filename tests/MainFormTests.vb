@@ -130,6 +130,9 @@ Public Class MainFormTests
                      m_prcProgram.StandardInput.WriteLine("key not a key")
                      Assert.True(Shows("MESSAGE Device Licence"))
                      Assert.Empty(clsSettings.LoadSettings().RegisteredDevices)
+                     m_prcProgram.StandardInput.WriteLine("cancel")
+                     Assert.True(Shows("ENDED"))
+                     Assert.True(m_prcProgram.WaitForExit(20000))
                  End Sub)
     End Sub
 
@@ -143,6 +146,7 @@ Public Class MainFormTests
                      Assert.True(Shows("VISIBLE True"))
                      m_prcProgram.StandardInput.WriteLine("exit")
                      Assert.True(Shows("ENDED"))
+                     Assert.True(m_prcProgram.WaitForExit(20000))
                  End Sub)
     End Sub
 End Class

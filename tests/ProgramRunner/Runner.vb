@@ -2,8 +2,9 @@
 ''' Test helper. Runs the program as its start command does (modStartUp.Main), in this process, and
 ''' writes what a person would see: each new line of the main form's status box, "LICENCE serial"
 ''' when the licence dialog shows, "MESSAGE caption" for each message box (which it closes) and
-''' "ENDED" when the program ends. Lines on its input click the main form's Open (tray), Debug and
-''' Exit, or enter a licence key. A program that hangs under Mono ends with this process.
+''' "ENDED" when the program's Main returns. Lines on its input click the main form's Open (tray),
+''' Debug and Exit, or enter a licence key or cancel the licence dialog. A program whose Main hangs
+''' under Mono ends with this process after a minute.
 ''' </summary>
 Module Runner
     Private m_frmMain As ExcellaWedge.frmMain
@@ -42,8 +43,13 @@ Module Runner
             Catch ex As InvalidOperationException
             End Try
         End While
-        Console.WriteLine(If(thrProgram.IsAlive, "TIMEOUT", "ENDED"))
-        Environment.Exit(0)
+        ' Once the program's Main has returned, the process ends by itself, unless the program
+        ' left a thread of its own running.
+        If thrProgram.IsAlive Then
+            Console.WriteLine("TIMEOUT")
+            Environment.Exit(0)
+        End If
+        Console.WriteLine("ENDED")
     End Sub
 
     Private Sub ReadCommands()
@@ -62,11 +68,15 @@ Module Runner
 
     Private Sub RunCommand(ByVal strCommand As String)
         Dim strWord As String = strCommand.Split(" "c)(0)
-        If strWord = "key" Then
+        If strWord = "key" Or strWord = "cancel" Then
             For Each frmKey As ExcellaWedge.frmLicense In Application.OpenForms.OfType(Of ExcellaWedge.frmLicense).ToList()
                 frmKey.BeginInvoke(Sub()
-                                       frmKey.txtKey.Text = strCommand.Substring(4)
-                                       frmKey.btnOK.PerformClick()
+                                       If strWord = "cancel" Then
+                                           frmKey.btnCancel.PerformClick()
+                                       Else
+                                           frmKey.txtKey.Text = strCommand.Substring(4)
+                                           frmKey.btnOK.PerformClick()
+                                       End If
                                    End Sub)
             Next
         Else
