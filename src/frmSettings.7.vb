@@ -251,6 +251,7 @@ Partial Public Class frmSettings
 
     Private Sub rbConnectionTypeNetwork_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbConnectionTypeNetwork.CheckedChanged
         txtConnectionHost.Enabled = rbConnectionTypeNetwork.Checked
+        txtConnectionHost.ReadOnly = Not rbConnectionTypeNetwork.Checked
     End Sub
 
 End Class

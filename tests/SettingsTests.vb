@@ -60,7 +60,11 @@ Public Class SettingsTests
         Open("secret")
         m_frmSettings.rbConnectionTypeNetwork.Checked = True
         Assert.True(m_frmSettings.txtConnectionHost.Enabled)
-        m_frmSettings.txtConnectionHost.Text = "127.0.0.1"
+        m_frmSettings.Activate()
+        m_frmSettings.txtConnectionHost.Focus()
+        Pump()
+        SendKeys.SendWait("127.0.0.1")
+        Pump()
         g_blnCloseDevice = False
         g_blnOpenDevice = False
 
