@@ -255,6 +255,9 @@ Friend Class frmMain
                                         Throw
                                     Catch ex As Exception
                                         CloseDevice()
+                                        ' A network device raises no insertion event, so a failed
+                                        ' open is tried again on the next pass.
+                                        g_blnOpenDevice = True
                                     End Try
                                 End If
                             End If

@@ -100,9 +100,15 @@ Public Class MainFormTests
     <Fact>
     Public Sub NetworkDeviceIsOpenedByItsHost()
         Scenario(Sub()
-                     AddDevice("127.0.0.1", "AllMode")
                      StartProgram(New clsSettings With {.ConnectionType = "Network", .ConnectionNetworkName = "127.0.0.1"})
+                     Assert.True(Shows("Waiting for device to become ready..."))
 
+                     ' The device answers only after the first try. It comes in whole, with a serial
+                     ' that matches no USB device ID, so the watcher's insertion event is ignored.
+                     Dim strStaged As String = Path.Combine(OutputFolder, "127.0.0.1")
+                     Directory.CreateDirectory(strStaged)
+                     File.WriteAllText(Path.Combine(strStaged, "serial"), "NET\1")
+                     Directory.Move(strStaged, Path.Combine(DevicesFolder, "127.0.0.1"))
                      Assert.True(Shows("Network device ""http://127.0.0.1/"" opened."))
                  End Sub)
     End Sub
