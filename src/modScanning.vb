@@ -251,6 +251,8 @@ Module modScanning
                                     Case ImageFileType.Tif
                                         dConvertedImage.Save(String.Format("{0}.tif", strFileName), System.Drawing.Imaging.ImageFormat.Tiff)
                                 End Select
+                                dConvertedImage.Dispose()
+                                dScannedImage.Dispose()
                             End Using
                         End If
                     End If
