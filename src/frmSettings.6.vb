@@ -32,12 +32,12 @@ Partial Public Class frmSettings
                     If radPrefixChqNo.Checked = True Then
                         intDelimeterPosition = strNewCheqNo.IndexOf("<" & txtDelimeter.Text.Trim & ">")
                         If intDelimeterPosition > -1 Then
-                            strNewCheqNo = strNewCheqNo.Remove(intDelimeterPosition, txtDelimeter.Text.Length + 2)
+                            strNewCheqNo = strNewCheqNo.Remove(intDelimeterPosition, txtDelimeter.Text.Trim.Length + 2)
                         End If
                     Else
                         intDelimeterPosition = strRemainCheqNo.IndexOf("<" & txtDelimeter.Text.Trim & ">")
                         If intDelimeterPosition > -1 Then
-                            strRemainCheqNo = strRemainCheqNo.Remove(intDelimeterPosition, txtDelimeter.Text.Length + 2)
+                            strRemainCheqNo = strRemainCheqNo.Remove(intDelimeterPosition, txtDelimeter.Text.Trim.Length + 2)
                         End If
                     End If
 
@@ -59,12 +59,12 @@ Partial Public Class frmSettings
                     If radPrefixBSB.Checked = True Then
                         intDelimeterPosition = strNewCheqNo.IndexOf("<" & txtDelimeter.Text.Trim & ">")
                         If intDelimeterPosition > -1 Then
-                            strNewCheqNo = strNewCheqNo.Remove(intDelimeterPosition, txtDelimeter.Text.Length + 2)
+                            strNewCheqNo = strNewCheqNo.Remove(intDelimeterPosition, txtDelimeter.Text.Trim.Length + 2)
                         End If
                     Else
                         intDelimeterPosition = strRemainCheqNo.IndexOf("<" & txtDelimeter.Text.Trim & ">")
                         If intDelimeterPosition > -1 Then
-                            strRemainCheqNo = strRemainCheqNo.Remove(intDelimeterPosition, txtDelimeter.Text.Length + 2)
+                            strRemainCheqNo = strRemainCheqNo.Remove(intDelimeterPosition, txtDelimeter.Text.Trim.Length + 2)
                         End If
                     End If
 
@@ -85,12 +85,12 @@ Partial Public Class frmSettings
                     If radPrefixAccNo.Checked = True Then
                         intDelimeterPosition = strNewCheqNo.IndexOf("<" & txtDelimeter.Text.Trim & ">")
                         If intDelimeterPosition > -1 Then
-                            strNewCheqNo = strNewCheqNo.Remove(intDelimeterPosition, txtDelimeter.Text.Length + 2)
+                            strNewCheqNo = strNewCheqNo.Remove(intDelimeterPosition, txtDelimeter.Text.Trim.Length + 2)
                         End If
                     Else
                         intDelimeterPosition = strRemainCheqNo.IndexOf("<" & txtDelimeter.Text.Trim & ">")
                         If intDelimeterPosition > -1 Then
-                            strRemainCheqNo = strRemainCheqNo.Remove(intDelimeterPosition, txtDelimeter.Text.Length + 2)
+                            strRemainCheqNo = strRemainCheqNo.Remove(intDelimeterPosition, txtDelimeter.Text.Trim.Length + 2)
                         End If
                     End If
 
