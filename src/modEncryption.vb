@@ -106,6 +106,8 @@ Module modEncryption
 #End Region
     '##############################################################################################
 
+    'RSA key pair, kept in a named key container so that RSADecrypt uses the key RSAEncrypt used.
+    Private mRSAParameters As CspParameters = New CspParameters With {.KeyContainerName = "ExcellaWedge"}
 
     Public Function RSAEncrypt(ByVal strData As String) As String
         Try
@@ -114,24 +116,24 @@ Module modEncryption
             Dim BytesToEncrypt As Byte() = ByteConverter.GetBytes(strData)
 
             Dim TextEncrypted As Byte()
-            Dim RSA As New RSACryptoServiceProvider
+            Dim RSA As New RSACryptoServiceProvider(mRSAParameters)
             TextEncrypted = RSA.Encrypt(BytesToEncrypt, False)
 
-            RSAEncrypt = ByteConverter.GetString(TextEncrypted)
+            RSAEncrypt = Convert.ToBase64String(TextEncrypted)
         Catch ex As Exception
             'nothing
         End Try
 
-        Return strData
+        Return RSAEncrypt
     End Function
 
     Public Function RSADecrypt(ByVal strData As String) As String
         Try
             Dim ByteConverter As ASCIIEncoding = New ASCIIEncoding
-            Dim BytesToEncrypt As Byte() = ByteConverter.GetBytes(strData)
+            Dim BytesToEncrypt As Byte() = Convert.FromBase64String(strData)
 
             Dim TextDecrypted As Byte()
-            Dim RSA As New RSACryptoServiceProvider
+            Dim RSA As New RSACryptoServiceProvider(mRSAParameters)
             TextDecrypted = RSA.Decrypt(BytesToEncrypt, False)
 
             RSADecrypt = ByteConverter.GetString(TextDecrypted)
@@ -139,7 +141,7 @@ Module modEncryption
             'nothing
         End Try
 
-        Return strData
+        Return RSADecrypt
 
     End Function
 
