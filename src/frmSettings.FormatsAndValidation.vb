@@ -233,11 +233,11 @@ Partial Public Class frmSettings
                         ' SaveFormatToArrList. Any other value leaves no radio checked, so saving
                         ' fails validation with "Please select Fill Direction" until one is
                         ' picked.
-                        If objField.FillDirection = 0 Then
+                        If objField.FillDirection = FillDirection.fsLeft Then
                             Me.radFillLeft.Checked = True
-                        ElseIf objField.FillDirection = 1 Then
+                        ElseIf objField.FillDirection = FillDirection.fsRight Then
                             Me.radFillRight.Checked = True
-                        ElseIf objField.FillDirection = 2 Then
+                        ElseIf objField.FillDirection = FillDirection.fsLeftandRight Then
                             Me.radFillBoth.Checked = True
                         Else
                             Me.radFillLeft.Checked = False
@@ -528,11 +528,11 @@ Partial Public Class frmSettings
                         ' previous value. ValidateFormatSettingInput rejects that state if it runs
                         ' first.
                         If Me.radFillLeft.Checked = True Then
-                            objField.FillDirection = 0
+                            objField.FillDirection = FillDirection.fsLeft
                         ElseIf Me.radFillRight.Checked = True Then
-                            objField.FillDirection = 1
+                            objField.FillDirection = FillDirection.fsRight
                         ElseIf Me.radFillBoth.Checked = True Then
-                            objField.FillDirection = 2
+                            objField.FillDirection = FillDirection.fsLeftandRight
                         End If
 
                     Else
@@ -542,7 +542,7 @@ Partial Public Class frmSettings
                         objField.IsFill = False
                         objField.FillLength = 0
                         objField.FillChar = 32
-                        objField.FillDirection = 0
+                        objField.FillDirection = FillDirection.fsLeft
                     End If
 
                     '- Replace
@@ -619,18 +619,18 @@ Partial Public Class frmSettings
                         objField.FillChar = ConvertToInteger(Me.txtFillChar.Text.Trim())
 
                         If Me.radFillLeft.Checked = True Then
-                            objField.FillDirection = 0
+                            objField.FillDirection = FillDirection.fsLeft
                         ElseIf Me.radFillRight.Checked = True Then
-                            objField.FillDirection = 1
+                            objField.FillDirection = FillDirection.fsRight
                         ElseIf Me.radFillBoth.Checked = True Then
-                            objField.FillDirection = 2
+                            objField.FillDirection = FillDirection.fsLeftandRight
                         End If
 
                     Else
                         objField.IsFill = False
                         objField.FillLength = 0
                         objField.FillChar = 32
-                        objField.FillDirection = 0
+                        objField.FillDirection = FillDirection.fsLeft
                     End If
 
                     '- Replace
@@ -708,18 +708,18 @@ Partial Public Class frmSettings
                         objField.FillChar = ConvertToInteger(Me.txtFillChar.Text.Trim())
 
                         If Me.radFillLeft.Checked = True Then
-                            objField.FillDirection = 0
+                            objField.FillDirection = FillDirection.fsLeft
                         ElseIf Me.radFillRight.Checked = True Then
-                            objField.FillDirection = 1
+                            objField.FillDirection = FillDirection.fsRight
                         ElseIf Me.radFillBoth.Checked = True Then
-                            objField.FillDirection = 2
+                            objField.FillDirection = FillDirection.fsLeftandRight
                         End If
 
                     Else
                         objField.IsFill = False
                         objField.FillLength = 0
                         objField.FillChar = 32
-                        objField.FillDirection = 0
+                        objField.FillDirection = FillDirection.fsLeft
                     End If
 
                     '- Replace

@@ -148,7 +148,7 @@ Partial Public Class frmSettings
             If strFieldFormat.Length = 0 Then strFieldFormat = strField
             lstGroups.Add(strFieldFormat)
             If Not g_strFieldsFormatArr.Exists(Function(f) f.Name = strField) Then
-                g_strFieldsFormatArr.Add(New clsField(strField, 999, False, 0, 32, 0, False, False, False, False, False, 32, 32, False, 45, "<9>", False))
+                g_strFieldsFormatArr.Add(New clsField(strField, 999, False, 0, 32, FillDirection.fsLeft, False, False, False, False, False, 32, 32, False, 45, "<9>", False))
             End If
         End If
         g_strFinalFormat = String.Join(" ", lstGroups)
