@@ -147,7 +147,7 @@ Module modDataOutput
         ' Date      Reason
         ' 04 JUN 13  46-Initial Create
         '******************************************************************************
-        Dim un As clsField
+        Dim objField As clsField
         Dim strLowerCase As String = ""
         Dim i As Integer, j As Integer, k As Integer
         Dim strFillChar As String
@@ -218,23 +218,23 @@ Module modDataOutput
             ' Rules match by name, ignoring case, and run in list order. A field that is empty
             ' skips its rule. Within a rule the steps run in a fixed order: truncate, remove
             ' dashes, spaces and letters, trim zeros, fill, replace.
-            For Each un In clsGlobal.g_strFieldsFormatArr
+            For Each objField In clsGlobal.g_strFieldsFormatArr
 
-                If (un.Name.ToLower.Equals("<cheqno>")) AndAlso strChqNoOut.Length > 0 Then
+                If (objField.Name.ToLower.Equals("<cheqno>")) AndAlso strChqNoOut.Length > 0 Then
 
                     ' A MaxLength of 999 means no limit. Truncation comes before the removals, so
                     ' MaxLength counts dashes and spaces: with dash removal on, MaxLength 6 turns
                     ' "12-34-56" into "12-34-" and then into "1234".
-                    If un.MaxLength <> 999 Then
-                        If strChqNoOut.Length > un.MaxLength Then
-                            strChqNoOut = strChqNoOut.Substring(0, un.MaxLength)
+                    If objField.MaxLength <> 999 Then
+                        If strChqNoOut.Length > objField.MaxLength Then
+                            strChqNoOut = strChqNoOut.Substring(0, objField.MaxLength)
                         End If
                     End If
 
-                    If un.IsRemoveDashes Then strChqNoOut = strChqNoOut.Replace("-", "")
-                    If un.IsRemoveSpaces Then strChqNoOut = strChqNoOut.Replace(" ", "")
+                    If objField.IsRemoveDashes Then strChqNoOut = strChqNoOut.Replace("-", "")
+                    If objField.IsRemoveSpaces Then strChqNoOut = strChqNoOut.Replace(" ", "")
 
-                    If un.IsRemoveChars Then
+                    If objField.IsRemoveChars Then
                         ' k can be reused here because the split positions are no longer needed.
                         ' For Each walks the string as it was when the loop began, while k tracks
                         ' that character's place in the shrinking copy. Worked: in "1a2b", "a" is
@@ -250,42 +250,42 @@ Module modDataOutput
                     End If     ' Remove Chars
 
                     ' Every leading zero is removed, so "000" becomes empty.
-                    If un.IsRemoveLeadingZeros Then strChqNoOut = strChqNoOut.TrimStart(New Char() {"0"c})
+                    If objField.IsRemoveLeadingZeros Then strChqNoOut = strChqNoOut.TrimStart(New Char() {"0"c})
 
-                    If un.IsFill Then
+                    If objField.IsFill Then
                         strFillChar = ""
                         ' Adds exactly FillLength copies of Chr(FillChar) and does not pad to a
                         ' width. Left-and-right adds FillLength copies on each side. Because fill
                         ' comes after truncation, the result can exceed MaxLength.
-                        For m = 0 To un.FillLength - 1
-                            strFillChar = strFillChar & Chr(un.FillChar)
+                        For m = 0 To objField.FillLength - 1
+                            strFillChar = strFillChar & Chr(objField.FillChar)
                         Next
-                        If un.FillDirection = FillDirection.fsLeft Then
+                        If objField.FillDirection = FillDirection.fsLeft Then
                             strChqNoOut = strFillChar & strChqNoOut
-                        ElseIf un.FillDirection = FillDirection.fsRight Then
+                        ElseIf objField.FillDirection = FillDirection.fsRight Then
                             strChqNoOut = strChqNoOut & strFillChar
-                        ElseIf un.FillDirection = FillDirection.fsLeftandRight Then
+                        ElseIf objField.FillDirection = FillDirection.fsLeftandRight Then
                             strChqNoOut = strFillChar & strChqNoOut & strFillChar
                         End If
                     End If
 
                     ' Replacement runs last, so it also changes any fill characters just added.
-                    If un.IsReplace Then strChqNoOut = strChqNoOut.Replace(Chr(un.OldChar), Chr(un.NewChar))
+                    If objField.IsReplace Then strChqNoOut = strChqNoOut.Replace(Chr(objField.OldChar), Chr(objField.NewChar))
                     End If    'Cheque No
 
                 ' Same steps and order as the cheque number field.
-                If (un.Name.ToLower.Equals("<bsb>")) AndAlso strBsbOut.Length > 0 Then
+                If (objField.Name.ToLower.Equals("<bsb>")) AndAlso strBsbOut.Length > 0 Then
 
-                    If un.MaxLength <> 999 Then
-                        If strBsbOut.Length > un.MaxLength Then
-                            strBsbOut = strBsbOut.Substring(0, un.MaxLength)
+                    If objField.MaxLength <> 999 Then
+                        If strBsbOut.Length > objField.MaxLength Then
+                            strBsbOut = strBsbOut.Substring(0, objField.MaxLength)
                         End If
                     End If
 
-                    If un.IsRemoveDashes Then strBsbOut = strBsbOut.Replace("-", "")
-                    If un.IsRemoveSpaces Then strBsbOut = strBsbOut.Replace(" ", "")
+                    If objField.IsRemoveDashes Then strBsbOut = strBsbOut.Replace("-", "")
+                    If objField.IsRemoveSpaces Then strBsbOut = strBsbOut.Replace(" ", "")
 
-                    If un.IsRemoveChars Then
+                    If objField.IsRemoveChars Then
                         j = 0
                         For Each c As Char In strBsbOut
                             If Char.IsLetter(c) Then
@@ -296,38 +296,38 @@ Module modDataOutput
                         Next
                     End If     ' Remove Chars
 
-                    If un.IsRemoveLeadingZeros Then strBsbOut = strBsbOut.TrimStart(New Char() {"0"c})
+                    If objField.IsRemoveLeadingZeros Then strBsbOut = strBsbOut.TrimStart(New Char() {"0"c})
 
-                    If un.IsFill Then
+                    If objField.IsFill Then
                         strFillChar = ""
-                        For n = 0 To un.FillLength - 1
-                            strFillChar = strFillChar & Chr(un.FillChar)
+                        For n = 0 To objField.FillLength - 1
+                            strFillChar = strFillChar & Chr(objField.FillChar)
                         Next
-                        If un.FillDirection = FillDirection.fsLeft Then
+                        If objField.FillDirection = FillDirection.fsLeft Then
                             strBsbOut = strFillChar & strBsbOut
-                        ElseIf un.FillDirection = FillDirection.fsRight Then
+                        ElseIf objField.FillDirection = FillDirection.fsRight Then
                             strBsbOut = strBsbOut & strFillChar
-                        ElseIf un.FillDirection = FillDirection.fsLeftandRight Then
+                        ElseIf objField.FillDirection = FillDirection.fsLeftandRight Then
                             strBsbOut = strFillChar & strBsbOut & strFillChar
                         End If
                     End If
 
-                    If un.IsReplace Then strBsbOut = strBsbOut.Replace(Chr(un.OldChar), Chr(un.NewChar))
+                    If objField.IsReplace Then strBsbOut = strBsbOut.Replace(Chr(objField.OldChar), Chr(objField.NewChar))
                     End If    'BSB
 
                 ' Same steps and order as the cheque number field.
-                If (un.Name.ToLower.Equals("<accno>")) AndAlso strAccNoOut.Length > 0 Then
+                If (objField.Name.ToLower.Equals("<accno>")) AndAlso strAccNoOut.Length > 0 Then
 
-                    If un.MaxLength <> 999 Then
-                        If strAccNoOut.Length > un.MaxLength Then
-                            strAccNoOut = strAccNoOut.Substring(0, un.MaxLength)
+                    If objField.MaxLength <> 999 Then
+                        If strAccNoOut.Length > objField.MaxLength Then
+                            strAccNoOut = strAccNoOut.Substring(0, objField.MaxLength)
                         End If
                     End If
 
-                    If un.IsRemoveDashes Then strAccNoOut = strAccNoOut.Replace("-", "")
-                    If un.IsRemoveSpaces Then strAccNoOut = strAccNoOut.Replace(" ", "")
+                    If objField.IsRemoveDashes Then strAccNoOut = strAccNoOut.Replace("-", "")
+                    If objField.IsRemoveSpaces Then strAccNoOut = strAccNoOut.Replace(" ", "")
 
-                    If un.IsRemoveChars Then
+                    If objField.IsRemoveChars Then
                         p = 0
                         For Each c As Char In strAccNoOut
                             If Char.IsLetter(c) Then
@@ -338,26 +338,26 @@ Module modDataOutput
                         Next
                     End If     ' Remove Chars
 
-                    If un.IsRemoveLeadingZeros Then strAccNoOut = strAccNoOut.TrimStart(New Char() {"0"c})
+                    If objField.IsRemoveLeadingZeros Then strAccNoOut = strAccNoOut.TrimStart(New Char() {"0"c})
 
-                    If un.IsFill Then
+                    If objField.IsFill Then
                         strFillChar = ""
-                        For m = 0 To un.FillLength - 1
-                            strFillChar = strFillChar & Chr(un.FillChar)
+                        For m = 0 To objField.FillLength - 1
+                            strFillChar = strFillChar & Chr(objField.FillChar)
                         Next
-                        If un.FillDirection = FillDirection.fsLeft Then
+                        If objField.FillDirection = FillDirection.fsLeft Then
                             strAccNoOut = strFillChar & strAccNoOut
-                        ElseIf un.FillDirection = FillDirection.fsRight Then
+                        ElseIf objField.FillDirection = FillDirection.fsRight Then
                             strAccNoOut = strAccNoOut & strFillChar
-                        ElseIf un.FillDirection = FillDirection.fsLeftandRight Then
+                        ElseIf objField.FillDirection = FillDirection.fsLeftandRight Then
                             strAccNoOut = strFillChar & strAccNoOut & strFillChar
                         End If
                     End If
 
-                    If un.IsReplace Then strAccNoOut = strAccNoOut.Replace(Chr(un.OldChar), Chr(un.NewChar))
+                    If objField.IsReplace Then strAccNoOut = strAccNoOut.Replace(Chr(objField.OldChar), Chr(objField.NewChar))
                     End If    'Account No
 
-            Next un
+            Next objField
 
 
             ' blnRetValue matters only on the error path.
