@@ -61,7 +61,7 @@ Public Class clsField
     ''' does not catch two of them swapped at a call site, so pass them in exactly this order.
     ''' </summary>
     Public Sub New(ByVal strName As String, ByVal intMaxlength As Integer, ByVal blnFill As Boolean, _
-        ByVal intFillLenth As Integer, ByVal charFillChar As Int16, ByVal intFillDirection As Integer, _
+        ByVal intFillLength As Integer, ByVal charFillChar As Int16, ByVal intFillDirection As Integer, _
         ByVal blnRemoveDashes As Boolean, ByVal blnRemoveSpaces As Boolean, _
         ByVal blnRemoveLeadingZeros As Boolean, ByVal blnRemoveChars As Boolean, _
         ByVal blnReplace As Boolean, ByVal charOld As Int16, ByVal charNew As Int16, _
@@ -71,8 +71,7 @@ Public Class clsField
         m_intMaxLength = intMaxlength
 
         m_blnFill = blnFill
-        ' The parameter name is spelled intFillLenth; it is stored as the fill length.
-        m_intFillLength = intFillLenth
+        m_intFillLength = intFillLength
         m_charFillChar = charFillChar
         m_intFillDirection = intFillDirection
 

@@ -8,7 +8,7 @@ Partial Public Class frmSettings
     ''' </summary>
     Private Sub btnAddTAB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddTAB.Click
 
-        Dim m_strTemp As String = ""
+        Dim strTemp As String = ""
 
         If grpFinalPreSuf.Visible = True Then
             If radPrefixFinal.Checked = True Then
@@ -27,7 +27,7 @@ Partial Public Class frmSettings
                 ' The old text must be captured before the field changes, because it is the search
                 ' string for the Replace below. It must not be empty, since String.Replace rejects
                 ' an empty search string.
-                m_strTemp = g_strChequeNoFormat
+                strTemp = g_strChequeNoFormat
 
                 If radPrefixChqNo.Checked = True Then
                     g_strChequeNoFormat = "<9>" & g_strChequeNoFormat
@@ -38,11 +38,11 @@ Partial Public Class frmSettings
                 ' Every copy of the old text in the final format is replaced, including one that
                 ' sits inside another part's format. Example: old "<CHEQNO>", new "<CHEQNO><9>",
                 ' so "<BSB><CHEQNO>" becomes "<BSB><CHEQNO><9>".
-                g_strFinalFormat = g_strFinalFormat.Replace(m_strTemp, g_strChequeNoFormat)
+                g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strChequeNoFormat)
                 txtChequeNoFormat.Text = g_strChequeNoFormat
 
             ElseIf chkBSBEdit.Checked = True Then
-                m_strTemp = g_strBSBFormat
+                strTemp = g_strBSBFormat
 
                 If radPrefixBSB.Checked = True Then
                     g_strBSBFormat = "<9>" & g_strBSBFormat
@@ -51,10 +51,10 @@ Partial Public Class frmSettings
                 End If
 
                 txtBSBFormat.Text = g_strBSBFormat
-                g_strFinalFormat = g_strFinalFormat.Replace(m_strTemp, g_strBSBFormat)
+                g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strBSBFormat)
 
             ElseIf chkAccNoEdit.Checked = True Then
-                m_strTemp = g_strAccNoFormat
+                strTemp = g_strAccNoFormat
 
                 If radPrefixAccNo.Checked = True Then
                     g_strAccNoFormat = "<9>" & g_strAccNoFormat
@@ -63,7 +63,7 @@ Partial Public Class frmSettings
                 End If
 
                 txtAccountNoFormat.Text = g_strAccNoFormat
-                g_strFinalFormat = g_strFinalFormat.Replace(m_strTemp, g_strAccNoFormat)
+                g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strAccNoFormat)
 
             End If
 
@@ -231,7 +231,7 @@ Partial Public Class frmSettings
     ''' </summary>
     Private Sub btnAddCR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddCR.Click
 
-        Dim m_strTemp As String = ""
+        Dim strTemp As String = ""
 
         If grpFinalPreSuf.Visible = True Then
             If radPrefixFinal.Checked = True Then
@@ -245,7 +245,7 @@ Partial Public Class frmSettings
 
         Else
             If chkChequeNoEdit.Checked = True Then
-                m_strTemp = g_strChequeNoFormat
+                strTemp = g_strChequeNoFormat
 
                 If radPrefixChqNo.Checked = True Then
                     g_strChequeNoFormat = "<13>" & g_strChequeNoFormat
@@ -254,10 +254,10 @@ Partial Public Class frmSettings
                 End If
 
                 txtChequeNoFormat.Text = g_strChequeNoFormat
-                g_strFinalFormat = g_strFinalFormat.Replace(m_strTemp, g_strChequeNoFormat)
+                g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strChequeNoFormat)
 
             ElseIf chkBSBEdit.Checked = True Then
-                m_strTemp = g_strBSBFormat
+                strTemp = g_strBSBFormat
 
                 If radPrefixBSB.Checked = True Then
                     g_strBSBFormat = "<13>" & g_strBSBFormat
@@ -266,10 +266,10 @@ Partial Public Class frmSettings
                 End If
 
                 txtBSBFormat.Text = g_strBSBFormat
-                g_strFinalFormat = g_strFinalFormat.Replace(m_strTemp, g_strBSBFormat)
+                g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strBSBFormat)
 
             ElseIf chkAccNoEdit.Checked = True Then
-                m_strTemp = g_strAccNoFormat
+                strTemp = g_strAccNoFormat
 
                 If radPrefixAccNo.Checked = True Then
                     g_strAccNoFormat = "<13>" & g_strAccNoFormat
@@ -278,7 +278,7 @@ Partial Public Class frmSettings
                 End If
 
                 txtAccountNoFormat.Text = g_strAccNoFormat
-                g_strFinalFormat = g_strFinalFormat.Replace(m_strTemp, g_strAccNoFormat)
+                g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strAccNoFormat)
 
             End If
 
@@ -425,7 +425,7 @@ Partial Public Class frmSettings
     ''' </summary>
     Private Sub btnAddCRLF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddCRLF.Click
 
-        Dim m_strTemp As String = ""
+        Dim strTemp As String = ""
 
         If grpFinalPreSuf.Visible = True Then
             If radPrefixFinal.Checked = True Then
@@ -439,7 +439,7 @@ Partial Public Class frmSettings
 
         Else
             If chkChequeNoEdit.Checked = True Then
-                m_strTemp = g_strChequeNoFormat
+                strTemp = g_strChequeNoFormat
 
                 If radPrefixChqNo.Checked = True Then
                     g_strChequeNoFormat = "<13,10>" & g_strChequeNoFormat
@@ -448,10 +448,10 @@ Partial Public Class frmSettings
                 End If
 
                 txtChequeNoFormat.Text = g_strChequeNoFormat
-                g_strFinalFormat = g_strFinalFormat.Replace(m_strTemp, g_strChequeNoFormat)
+                g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strChequeNoFormat)
 
             ElseIf chkBSBEdit.Checked = True Then
-                m_strTemp = g_strBSBFormat
+                strTemp = g_strBSBFormat
 
                 If radPrefixBSB.Checked = True Then
                     g_strBSBFormat = "<13,10>" & g_strBSBFormat
@@ -460,10 +460,10 @@ Partial Public Class frmSettings
                 End If
 
                 txtBSBFormat.Text = g_strBSBFormat
-                g_strFinalFormat = g_strFinalFormat.Replace(m_strTemp, g_strBSBFormat)
+                g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strBSBFormat)
 
             ElseIf chkAccNoEdit.Checked = True Then
-                m_strTemp = g_strAccNoFormat
+                strTemp = g_strAccNoFormat
 
                 If radPrefixAccNo.Checked = True Then
                     g_strAccNoFormat = "<13,10>" & g_strAccNoFormat
@@ -472,7 +472,7 @@ Partial Public Class frmSettings
                 End If
 
                 txtAccountNoFormat.Text = g_strAccNoFormat
-                g_strFinalFormat = g_strFinalFormat.Replace(m_strTemp, g_strAccNoFormat)
+                g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strAccNoFormat)
 
             End If
 
@@ -616,7 +616,7 @@ Partial Public Class frmSettings
     ''' </summary>
     Private Sub btnAddSpace_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddSpace.Click
 
-        Dim m_strTemp As String = ""
+        Dim strTemp As String = ""
 
         If grpFinalPreSuf.Visible = True Then
             If radPrefixFinal.Checked = True Then
@@ -630,7 +630,7 @@ Partial Public Class frmSettings
 
         Else
             If chkChequeNoEdit.Checked = True Then
-                m_strTemp = g_strChequeNoFormat
+                strTemp = g_strChequeNoFormat
 
                 If radPrefixChqNo.Checked = True Then
                     g_strChequeNoFormat = "<32>" & g_strChequeNoFormat
@@ -639,10 +639,10 @@ Partial Public Class frmSettings
                 End If
 
                 txtChequeNoFormat.Text = g_strChequeNoFormat
-                g_strFinalFormat = g_strFinalFormat.Replace(m_strTemp, g_strChequeNoFormat)
+                g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strChequeNoFormat)
 
             ElseIf chkBSBEdit.Checked = True Then
-                m_strTemp = g_strBSBFormat
+                strTemp = g_strBSBFormat
 
                 If radPrefixBSB.Checked = True Then
                     g_strBSBFormat = "<32>" & g_strBSBFormat
@@ -651,10 +651,10 @@ Partial Public Class frmSettings
                 End If
 
                 txtBSBFormat.Text = g_strBSBFormat
-                g_strFinalFormat = g_strFinalFormat.Replace(m_strTemp, g_strBSBFormat)
+                g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strBSBFormat)
 
             ElseIf chkAccNoEdit.Checked = True Then
-                m_strTemp = g_strAccNoFormat
+                strTemp = g_strAccNoFormat
 
                 If radPrefixAccNo.Checked = True Then
                     g_strAccNoFormat = "<32>" & g_strAccNoFormat
@@ -663,7 +663,7 @@ Partial Public Class frmSettings
                 End If
 
                 txtAccountNoFormat.Text = g_strAccNoFormat
-                g_strFinalFormat = g_strFinalFormat.Replace(m_strTemp, g_strAccNoFormat)
+                g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strAccNoFormat)
 
             End If
 
@@ -807,7 +807,7 @@ Partial Public Class frmSettings
     ''' </summary>
     Private Sub btnAddDelimeter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddDelimeter.Click
 
-        Dim m_strTemp As String = ""
+        Dim strTemp As String = ""
 
         If ValidateDelimeterInput() = True Then
             If grpFinalPreSuf.Visible = True Then
@@ -824,7 +824,7 @@ Partial Public Class frmSettings
 
             Else
                 If chkChequeNoEdit.Checked = True Then
-                    m_strTemp = g_strChequeNoFormat
+                    strTemp = g_strChequeNoFormat
 
                     If radPrefixChqNo.Checked = True Then
                         g_strChequeNoFormat = "<" & txtDelimeter.Text.Trim() & ">" & g_strChequeNoFormat
@@ -833,10 +833,10 @@ Partial Public Class frmSettings
                     End If
 
                     txtChequeNoFormat.Text = g_strChequeNoFormat
-                    g_strFinalFormat = g_strFinalFormat.Replace(m_strTemp, g_strChequeNoFormat)
+                    g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strChequeNoFormat)
 
                 ElseIf chkBSBEdit.Checked = True Then
-                    m_strTemp = g_strBSBFormat
+                    strTemp = g_strBSBFormat
 
                     If radPrefixBSB.Checked = True Then
                         g_strBSBFormat = "<" & txtDelimeter.Text.Trim() & ">" & g_strBSBFormat
@@ -845,10 +845,10 @@ Partial Public Class frmSettings
                     End If
 
                     txtBSBFormat.Text = g_strBSBFormat
-                    g_strFinalFormat = g_strFinalFormat.Replace(m_strTemp, g_strBSBFormat)
+                    g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strBSBFormat)
 
                 ElseIf chkAccNoEdit.Checked = True Then
-                    m_strTemp = g_strAccNoFormat
+                    strTemp = g_strAccNoFormat
 
                     If radPrefixAccNo.Checked = True Then
                         g_strAccNoFormat = "<" & txtDelimeter.Text.Trim() & ">" & g_strAccNoFormat
@@ -857,7 +857,7 @@ Partial Public Class frmSettings
                     End If
 
                     txtAccountNoFormat.Text = g_strAccNoFormat
-                    g_strFinalFormat = g_strFinalFormat.Replace(m_strTemp, g_strAccNoFormat)
+                    g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strAccNoFormat)
 
                 Else
                     ' With no field checked the formats stay unchanged; the output box is still

@@ -10,9 +10,9 @@ Partial Public Class frmSettings
         Dim intDelimeterPosition As Integer
         Dim arrNewString As New ArrayList(2)
 
-        Dim strNewCheqNo As String = ""
-        Dim strRemainCheqNo As String = ""
-        Dim strOriginalCheqNo As String = ""
+        Dim strPref As String = ""
+        Dim strSuf As String = ""
+        Dim strTemp As String = ""
 
         intPosition = 0
         intDelimeterPosition = 0
@@ -26,81 +26,81 @@ Partial Public Class frmSettings
             If chkChequeNoEdit.Checked = True Then
                 intPosition = clsGlobal.g_strChequeNoFormat.IndexOf("<CHEQNO>")
                 If intPosition > -1 Then
-                    strNewCheqNo = clsGlobal.g_strChequeNoFormat.Substring(0, intPosition)
-                    strRemainCheqNo = clsGlobal.g_strChequeNoFormat.Substring(intPosition + 8)
+                    strPref = clsGlobal.g_strChequeNoFormat.Substring(0, intPosition)
+                    strSuf = clsGlobal.g_strChequeNoFormat.Substring(intPosition + 8)
 
                     If radPrefixChqNo.Checked = True Then
-                        intDelimeterPosition = strNewCheqNo.IndexOf("<" & txtDelimeter.Text.Trim & ">")
+                        intDelimeterPosition = strPref.IndexOf("<" & txtDelimeter.Text.Trim & ">")
                         If intDelimeterPosition > -1 Then
-                            strNewCheqNo = strNewCheqNo.Remove(intDelimeterPosition, txtDelimeter.Text.Trim.Length + 2)
+                            strPref = strPref.Remove(intDelimeterPosition, txtDelimeter.Text.Trim.Length + 2)
                         End If
                     Else
-                        intDelimeterPosition = strRemainCheqNo.IndexOf("<" & txtDelimeter.Text.Trim & ">")
+                        intDelimeterPosition = strSuf.IndexOf("<" & txtDelimeter.Text.Trim & ">")
                         If intDelimeterPosition > -1 Then
-                            strRemainCheqNo = strRemainCheqNo.Remove(intDelimeterPosition, txtDelimeter.Text.Trim.Length + 2)
+                            strSuf = strSuf.Remove(intDelimeterPosition, txtDelimeter.Text.Trim.Length + 2)
                         End If
                     End If
 
-                    strOriginalCheqNo = clsGlobal.g_strChequeNoFormat
+                    strTemp = clsGlobal.g_strChequeNoFormat
                     clsGlobal.g_strChequeNoFormat = ""
 
-                    clsGlobal.g_strChequeNoFormat = strNewCheqNo & "<CHEQNO>" & strRemainCheqNo
+                    clsGlobal.g_strChequeNoFormat = strPref & "<CHEQNO>" & strSuf
                     txtChequeNoFormat.Text = clsGlobal.g_strChequeNoFormat
 
-                    clsGlobal.g_strFinalFormat = clsGlobal.g_strFinalFormat.Replace(strOriginalCheqNo, clsGlobal.g_strChequeNoFormat)
+                    clsGlobal.g_strFinalFormat = clsGlobal.g_strFinalFormat.Replace(strTemp, clsGlobal.g_strChequeNoFormat)
                 End If
 
             ElseIf chkBSBEdit.Checked = True Then
                 intPosition = clsGlobal.g_strBSBFormat.IndexOf("<BSB>")
                 If intPosition > -1 Then
-                    strNewCheqNo = clsGlobal.g_strBSBFormat.Substring(0, intPosition)
-                    strRemainCheqNo = clsGlobal.g_strBSBFormat.Substring(intPosition + 5)
+                    strPref = clsGlobal.g_strBSBFormat.Substring(0, intPosition)
+                    strSuf = clsGlobal.g_strBSBFormat.Substring(intPosition + 5)
 
                     If radPrefixBSB.Checked = True Then
-                        intDelimeterPosition = strNewCheqNo.IndexOf("<" & txtDelimeter.Text.Trim & ">")
+                        intDelimeterPosition = strPref.IndexOf("<" & txtDelimeter.Text.Trim & ">")
                         If intDelimeterPosition > -1 Then
-                            strNewCheqNo = strNewCheqNo.Remove(intDelimeterPosition, txtDelimeter.Text.Trim.Length + 2)
+                            strPref = strPref.Remove(intDelimeterPosition, txtDelimeter.Text.Trim.Length + 2)
                         End If
                     Else
-                        intDelimeterPosition = strRemainCheqNo.IndexOf("<" & txtDelimeter.Text.Trim & ">")
+                        intDelimeterPosition = strSuf.IndexOf("<" & txtDelimeter.Text.Trim & ">")
                         If intDelimeterPosition > -1 Then
-                            strRemainCheqNo = strRemainCheqNo.Remove(intDelimeterPosition, txtDelimeter.Text.Trim.Length + 2)
+                            strSuf = strSuf.Remove(intDelimeterPosition, txtDelimeter.Text.Trim.Length + 2)
                         End If
                     End If
 
-                    strOriginalCheqNo = clsGlobal.g_strBSBFormat
+                    strTemp = clsGlobal.g_strBSBFormat
                     clsGlobal.g_strBSBFormat = ""
 
-                    clsGlobal.g_strBSBFormat = strNewCheqNo & "<BSB>" & strRemainCheqNo
+                    clsGlobal.g_strBSBFormat = strPref & "<BSB>" & strSuf
                     txtBSBFormat.Text = clsGlobal.g_strBSBFormat
 
-                    clsGlobal.g_strFinalFormat = clsGlobal.g_strFinalFormat.Replace(strOriginalCheqNo, clsGlobal.g_strBSBFormat)
+                    clsGlobal.g_strFinalFormat = clsGlobal.g_strFinalFormat.Replace(strTemp, clsGlobal.g_strBSBFormat)
                 End If
             ElseIf chkAccNoEdit.Checked = True Then
                 intPosition = clsGlobal.g_strAccNoFormat.IndexOf("<ACCNO>")
                 If intPosition > -1 Then
-                    strNewCheqNo = clsGlobal.g_strAccNoFormat.Substring(0, intPosition)
-                    strRemainCheqNo = clsGlobal.g_strAccNoFormat.Substring(intPosition + 7)
+                    strPref = clsGlobal.g_strAccNoFormat.Substring(0, intPosition)
+                    strSuf = clsGlobal.g_strAccNoFormat.Substring(intPosition + 7)
 
                     If radPrefixAccNo.Checked = True Then
-                        intDelimeterPosition = strNewCheqNo.IndexOf("<" & txtDelimeter.Text.Trim & ">")
+                        intDelimeterPosition = strPref.IndexOf("<" & txtDelimeter.Text.Trim & ">")
                         If intDelimeterPosition > -1 Then
-                            strNewCheqNo = strNewCheqNo.Remove(intDelimeterPosition, txtDelimeter.Text.Trim.Length + 2)
+                            strPref = strPref.Remove(intDelimeterPosition, txtDelimeter.Text.Trim.Length + 2)
                         End If
                     Else
-                        intDelimeterPosition = strRemainCheqNo.IndexOf("<" & txtDelimeter.Text.Trim & ">")
+                        intDelimeterPosition = strSuf.IndexOf("<" & txtDelimeter.Text.Trim & ">")
                         If intDelimeterPosition > -1 Then
-                            strRemainCheqNo = strRemainCheqNo.Remove(intDelimeterPosition, txtDelimeter.Text.Trim.Length + 2)
+                            strSuf = strSuf.Remove(intDelimeterPosition, txtDelimeter.Text.Trim.Length + 2)
                         End If
                     End If
 
-                    strOriginalCheqNo = clsGlobal.g_strAccNoFormat
+                    strTemp = clsGlobal.g_strAccNoFormat
                     clsGlobal.g_strAccNoFormat = ""
 
-                    clsGlobal.g_strAccNoFormat = strNewCheqNo & "<ACCNO>" & strRemainCheqNo
+                    clsGlobal.g_strAccNoFormat = strPref & "<ACCNO>" & strSuf
                     txtAccountNoFormat.Text = clsGlobal.g_strAccNoFormat
 
-                    clsGlobal.g_strFinalFormat = clsGlobal.g_strFinalFormat.Replace(strOriginalCheqNo, clsGlobal.g_strAccNoFormat)
+                    clsGlobal.g_strFinalFormat = clsGlobal.g_strFinalFormat.Replace(strTemp, clsGlobal.g_strAccNoFormat)
                 End If
             Else
                 MsgBox("Please select a field to configure", MsgBoxStyle.Exclamation, "Removing Delimeter")
@@ -189,12 +189,12 @@ Partial Public Class frmSettings
     End Sub
 
     Private Sub SaveConnectionSettings()
-        Dim prevUsb As String = m_modExcellaDemo.Settings.ConnectionType
+        Dim prevConnectionType As String = m_modExcellaDemo.Settings.ConnectionType
         Dim prevHost As String = m_modExcellaDemo.Settings.ConnectionNetworkName
         m_modExcellaDemo.Settings.ConnectionType = CStr(IIf(rbConnectionTypeUsb.Checked, "USB", "Network"))
         m_modExcellaDemo.Settings.ConnectionNetworkName = txtConnectionHost.Text
         m_modExcellaDemo.Settings.SaveSettings()
-        If prevUsb <> m_modExcellaDemo.Settings.ConnectionType OrElse _
+        If prevConnectionType <> m_modExcellaDemo.Settings.ConnectionType OrElse _
                 (m_modExcellaDemo.Settings.ConnectionType = "Network" And prevHost <> m_modExcellaDemo.Settings.ConnectionNetworkName) Then
             m_modExcellaDemo.g_blnCloseDevice = True
             m_modExcellaDemo.g_blnOpenDevice = True

@@ -130,11 +130,11 @@ Module modEncryption
     Public Function RSADecrypt(ByVal strData As String) As String
         Try
             Dim ByteConverter As ASCIIEncoding = New ASCIIEncoding
-            Dim BytesToEncrypt As Byte() = Convert.FromBase64String(strData)
+            Dim BytesToDecrypt As Byte() = Convert.FromBase64String(strData)
 
             Dim TextDecrypted As Byte()
             Dim RSA As New RSACryptoServiceProvider(mRSAParameters)
-            TextDecrypted = RSA.Decrypt(BytesToEncrypt, False)
+            TextDecrypted = RSA.Decrypt(BytesToDecrypt, False)
 
             RSADecrypt = ByteConverter.GetString(TextDecrypted)
         Catch ex As Exception
