@@ -83,7 +83,6 @@ Partial Public Class frmSettings
 
         'remove tab characters from the text field
 
-        Dim arrErr As New System.Collections.ArrayList(2)
         Dim strPref As String = ""
         Dim strSuf As String = ""
         Dim strTemp As String = ""
@@ -115,8 +114,6 @@ Partial Public Class frmSettings
                         End If
                     End If
 
-                    strTemp = g_strFinalFormat
-                    g_strFinalFormat = ""
                     g_strFinalFormat = strPref & "Everything in the MICR line" & strSuf
                     txtOutput.Text = g_strFinalFormat
 
@@ -154,7 +151,6 @@ Partial Public Class frmSettings
                     ' the catch logs it and the final format keeps the old field text while the
                     ' field shows the new text.
                     strTemp = g_strChequeNoFormat
-                    g_strChequeNoFormat = ""
                     g_strChequeNoFormat = strPref & "<CHEQNO>" & strSuf
                     txtChequeNoFormat.Text = g_strChequeNoFormat
                     g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strChequeNoFormat)
@@ -180,7 +176,6 @@ Partial Public Class frmSettings
                     End If
 
                     strTemp = g_strBSBFormat
-                    g_strBSBFormat = ""
                     g_strBSBFormat = strPref & "<BSB>" & strSuf
                     txtBSBFormat.Text = g_strBSBFormat
                     g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strBSBFormat)
@@ -206,7 +201,6 @@ Partial Public Class frmSettings
                     End If
 
                     strTemp = g_strAccNoFormat
-                    g_strAccNoFormat = ""
                     g_strAccNoFormat = strPref & "<ACCNO>" & strSuf
                     txtAccountNoFormat.Text = g_strAccNoFormat
                     g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strAccNoFormat)
@@ -297,7 +291,6 @@ Partial Public Class frmSettings
 
         'remove CR characters from the text field
 
-        Dim arrErr As New System.Collections.ArrayList(2)
         Dim strPref As String = ""
         Dim strSuf As String = ""
         Dim strTemp As String = ""
@@ -325,8 +318,6 @@ Partial Public Class frmSettings
                         End If
                     End If
 
-                    strTemp = g_strFinalFormat
-                    g_strFinalFormat = ""
                     g_strFinalFormat = strPref & "Everything in the MICR line" & strSuf
                     txtOutput.Text = g_strFinalFormat
 
@@ -351,7 +342,6 @@ Partial Public Class frmSettings
                     End If
 
                     strTemp = g_strChequeNoFormat
-                    g_strChequeNoFormat = ""
                     g_strChequeNoFormat = strPref & "<CHEQNO>" & strSuf
                     txtChequeNoFormat.Text = g_strChequeNoFormat
                     g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strChequeNoFormat)
@@ -376,7 +366,6 @@ Partial Public Class frmSettings
                     End If
 
                     strTemp = g_strBSBFormat
-                    g_strBSBFormat = ""
                     g_strBSBFormat = strPref & "<BSB>" & strSuf
                     txtBSBFormat.Text = g_strBSBFormat
                     g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strBSBFormat)
@@ -401,7 +390,6 @@ Partial Public Class frmSettings
                     End If
 
                     strTemp = g_strAccNoFormat
-                    g_strAccNoFormat = ""
                     g_strAccNoFormat = strPref & "<ACCNO>" & strSuf
                     txtAccountNoFormat.Text = g_strAccNoFormat
                     g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strAccNoFormat)
@@ -489,7 +477,6 @@ Partial Public Class frmSettings
 
         'remove CR,LF characters from the text field
 
-        Dim arrErr As New System.Collections.ArrayList(2)
         Dim strPref As String = ""
         Dim strSuf As String = ""
         Dim strTemp As String = ""
@@ -516,8 +503,6 @@ Partial Public Class frmSettings
                         End If
                     End If
 
-                    strTemp = g_strFinalFormat
-                    g_strFinalFormat = ""
                     g_strFinalFormat = strPref & "Everything in the MICR line" & strSuf
                     txtOutput.Text = g_strFinalFormat
 
@@ -543,7 +528,6 @@ Partial Public Class frmSettings
                     End If
 
                     strTemp = g_strChequeNoFormat
-                    g_strChequeNoFormat = ""
                     g_strChequeNoFormat = strPref & "<CHEQNO>" & strSuf
                     txtChequeNoFormat.Text = g_strChequeNoFormat
                     g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strChequeNoFormat)
@@ -568,7 +552,6 @@ Partial Public Class frmSettings
                     End If
 
                     strTemp = g_strBSBFormat
-                    g_strBSBFormat = ""
                     g_strBSBFormat = strPref & "<BSB>" & strSuf
                     txtBSBFormat.Text = g_strBSBFormat
                     g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strBSBFormat)
@@ -593,7 +576,6 @@ Partial Public Class frmSettings
                     End If
 
                     strTemp = g_strAccNoFormat
-                    g_strAccNoFormat = ""
                     g_strAccNoFormat = strPref & "<ACCNO>" & strSuf
                     txtAccountNoFormat.Text = g_strAccNoFormat
                     g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strAccNoFormat)
@@ -680,7 +662,6 @@ Partial Public Class frmSettings
 
         'remove SPACE character from the text field
 
-        Dim arrErr As New System.Collections.ArrayList(2)
         Dim strPref As String = ""
         Dim strSuf As String = ""
         Dim strTemp As String = ""
@@ -707,8 +688,6 @@ Partial Public Class frmSettings
                         End If
                     End If
 
-                    strTemp = g_strFinalFormat
-                    g_strFinalFormat = ""
                     g_strFinalFormat = strPref & "Everything in the MICR line" & strSuf
                     txtOutput.Text = g_strFinalFormat
 
@@ -733,7 +712,6 @@ Partial Public Class frmSettings
                     End If
 
                     strTemp = g_strChequeNoFormat
-                    g_strChequeNoFormat = ""
                     g_strChequeNoFormat = strPref & "<CHEQNO>" & strSuf
                     txtChequeNoFormat.Text = g_strChequeNoFormat
                     g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strChequeNoFormat)
@@ -758,7 +736,6 @@ Partial Public Class frmSettings
                     End If
 
                     strTemp = g_strBSBFormat
-                    g_strBSBFormat = ""
                     g_strBSBFormat = strPref & "<BSB>" & strSuf
                     txtBSBFormat.Text = g_strBSBFormat
                     g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strBSBFormat)
@@ -783,7 +760,6 @@ Partial Public Class frmSettings
                     End If
 
                     strTemp = g_strAccNoFormat
-                    g_strAccNoFormat = ""
                     g_strAccNoFormat = strPref & "<ACCNO>" & strSuf
                     txtAccountNoFormat.Text = g_strAccNoFormat
                     g_strFinalFormat = g_strFinalFormat.Replace(strTemp, g_strAccNoFormat)

@@ -8,7 +8,6 @@ Partial Public Class frmSettings
     Private Sub btnRemoveDelimeter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemoveDelimeter.Click
         Dim intPosition As Integer
         Dim intDelimeterPosition As Integer
-        Dim arrNewString As New ArrayList(2)
 
         Dim strPref As String = ""
         Dim strSuf As String = ""
@@ -42,8 +41,6 @@ Partial Public Class frmSettings
                     End If
 
                     strTemp = clsGlobal.g_strChequeNoFormat
-                    clsGlobal.g_strChequeNoFormat = ""
-
                     clsGlobal.g_strChequeNoFormat = strPref & "<CHEQNO>" & strSuf
                     txtChequeNoFormat.Text = clsGlobal.g_strChequeNoFormat
 
@@ -69,8 +66,6 @@ Partial Public Class frmSettings
                     End If
 
                     strTemp = clsGlobal.g_strBSBFormat
-                    clsGlobal.g_strBSBFormat = ""
-
                     clsGlobal.g_strBSBFormat = strPref & "<BSB>" & strSuf
                     txtBSBFormat.Text = clsGlobal.g_strBSBFormat
 
@@ -95,8 +90,6 @@ Partial Public Class frmSettings
                     End If
 
                     strTemp = clsGlobal.g_strAccNoFormat
-                    clsGlobal.g_strAccNoFormat = ""
-
                     clsGlobal.g_strAccNoFormat = strPref & "<ACCNO>" & strSuf
                     txtAccountNoFormat.Text = clsGlobal.g_strAccNoFormat
 
