@@ -470,11 +470,8 @@ Module modDataOutput
         Dim strFinalFormat() As String
         Dim strSplitDeli As String
         Dim i As Integer, j As Integer
-        Dim f As Object
         Dim k As Integer, p As Integer
-        Dim fbs As Object
         Dim m As Integer, n As Integer
-        Dim fa As Object
         Dim q As Integer, r As Integer
         Dim strSplitDeliString() As String
 
@@ -531,8 +528,7 @@ Module modDataOutput
                                 ' must match exactly. Every rule named <cheqno> sends the value,
                                 ' so duplicate rules send it more than once.
                                 If strFinalFormat(j).ToLower.Equals("cheqno") Then
-                                    For Each f In clsGlobal.g_strFieldsFormatArr
-                                        fv = DirectCast(f, clsField)
+                                    For Each fv In clsGlobal.g_strFieldsFormatArr
                                         If (fv.Name.ToLower.Equals("<cheqno>")) Then
                                             ' With IsSplit, the value is cut at the delimiter
                                             ' character. The FormatsBetweenSplits tokens are typed
@@ -585,8 +581,7 @@ Module modDataOutput
                                     ' Send Cheque No
                                 ElseIf strFinalFormat(j).ToLower.Equals("bsb") Then
                                     ' Same handling as the cheque number.
-                                    For Each fbs In clsGlobal.g_strFieldsFormatArr
-                                        fv = DirectCast(fbs, clsField)
+                                    For Each fv In clsGlobal.g_strFieldsFormatArr
                                         If (fv.Name.ToLower.Equals("<bsb>")) Then
                                             If fv.IsSplit Then
 
@@ -626,8 +621,7 @@ Module modDataOutput
                                     ' Send BSB
                                 ElseIf strFinalFormat(j).ToLower.Equals("accno") Then
                                     ' Same handling as the cheque number.
-                                    For Each fa In clsGlobal.g_strFieldsFormatArr
-                                        fv = DirectCast(fa, clsField)
+                                    For Each fv In clsGlobal.g_strFieldsFormatArr
                                         If (fv.Name.ToLower.Equals("<accno>")) Then
                                             If fv.IsSplit Then
 

@@ -118,7 +118,6 @@ Module modScanning
     End Sub
 
     Private Sub PerformMSRScan()
-        Dim dtScanTime As Date = Now
         Dim dpProcess As DocumentProcess = DocumentProcess.MagStripe
         dpProcess.Process.DocumentFeedTimeout = 2000
         Dim prScanResult As ProcessResult = g_dDevice.ProcessDocument(dpProcess)
