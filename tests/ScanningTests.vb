@@ -1,7 +1,7 @@
 Imports System.Text.RegularExpressions
 
 ''' <summary>
-''' The scanning jobs, through modScanning.GetScanData with an opened stand-in device, as frmMain's
+''' The scans, through modScanning.GetScanData with an opened stand-in device, as frmMain's
 ''' thread calls it for a registered device.
 ''' </summary>
 Public Class ScanningTests
